@@ -283,6 +283,36 @@ Friend Class frmController
 
 #End Region
 
+#Region "Penalty Events"
+    Private Sub btnNewPenaltyHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNewPenaltyHome.Click
+        frmScoreboard.NewPenalty(dgvPenaltyListHome)
+    End Sub
+
+    Private Sub btnNewPenaltyVisitor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNewPenaltyVisitor.Click
+        frmScoreboard.NewPenalty(dgvPenaltyListVisitor)
+    End Sub
+
+    Private Sub btnEditPenaltyHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditPenaltyHome.Click
+        frmScoreboard.EditPenalty(dgvPenaltyListHome)
+    End Sub
+
+    Private Sub btnEditPenaltyVisitor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditPenaltyVisitor.Click
+        frmScoreboard.EditPenalty(dgvPenaltyListVisitor)
+    End Sub
+
+    Private Sub btnDeletePenaltyHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeletePenaltyHome.Click
+        frmScoreboard.DeletePenalty(dgvPenaltyListHome)
+    End Sub
+
+    Private Sub btnDeletePenaltyVisitor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeletePenaltyVisitor.Click
+        frmScoreboard.DeletePenalty(dgvPenaltyListVisitor)
+    End Sub
+
+    Private Sub btnPenaltyEditSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPenaltyEditSave.Click
+        frmScoreboard.SavePenalty()
+    End Sub
+#End Region
+
     Private Sub btnGameClock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGameClock.Click
         frmScoreboard.GameClockSwitch()
     End Sub
