@@ -54,9 +54,18 @@ Namespace MD.LED
         End Sub
 
         Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
-            Focus()
+            Me.Select()
             MyBase.OnMouseDown(e)
         End Sub
+
+        ''' <summary>Arrow keys reach the form's KeyDown instead of moving the focus on.</summary>
+        Protected Overrides Function IsInputKey(keyData As Keys) As Boolean
+            Select Case keyData And Keys.KeyCode
+                Case Keys.Left, Keys.Right, Keys.Up, Keys.Down
+                    Return True
+            End Select
+            Return MyBase.IsInputKey(keyData)
+        End Function
 
         ''' <summary>Draws the groups side by side, centred, with a colon between groups.</summary>
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
