@@ -58,7 +58,6 @@ Partial Class frmScoreboard
         Me.shpOuter.BorderWidth = 7
         Me.shpOuter.Location = New System.Drawing.Point(15, 14)
         Me.shpOuter.Name = "shpOuter"
-        Me.shpOuter.SelectionColor = System.Drawing.Color.Transparent
         Me.shpOuter.Size = New System.Drawing.Size(922, 505)
         '
         'shpInner
@@ -68,61 +67,54 @@ Partial Class frmScoreboard
         Me.shpInner.CornerRadius = 15
         Me.shpInner.Location = New System.Drawing.Point(257, 14)
         Me.shpInner.Name = "shpInner"
-        Me.shpInner.SelectionColor = System.Drawing.Color.Transparent
         Me.shpInner.Size = New System.Drawing.Size(437, 148)
         '
         'shpGoalHome
         '
-        Me.shpGoalHome.FillColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.shpGoalHome.FillColor = System.Drawing.Color.FromArgb(255, 128, 0)
         Me.shpGoalHome.FillStyle = Microsoft.VisualBasic.PowerPacks.FillStyle.Solid
         Me.shpGoalHome.Location = New System.Drawing.Point(260, 178)
         Me.shpGoalHome.Name = "shpGoalHome"
-        Me.shpGoalHome.SelectionColor = System.Drawing.Color.Transparent
         Me.shpGoalHome.Size = New System.Drawing.Size(50, 25)
         '
         'shpGoalVisitor
         '
-        Me.shpGoalVisitor.FillColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.shpGoalVisitor.FillColor = System.Drawing.Color.FromArgb(255, 128, 0)
         Me.shpGoalVisitor.FillStyle = Microsoft.VisualBasic.PowerPacks.FillStyle.Solid
         Me.shpGoalVisitor.Location = New System.Drawing.Point(642, 178)
         Me.shpGoalVisitor.Name = "shpGoalVisitor"
-        Me.shpGoalVisitor.SelectionColor = System.Drawing.Color.Transparent
         Me.shpGoalVisitor.Size = New System.Drawing.Size(50, 25)
         '
         'shpPenaltyIndicatorVisitor1
         '
-        Me.shpPenaltyIndicatorVisitor1.FillColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.shpPenaltyIndicatorVisitor1.FillColor = System.Drawing.Color.FromArgb(255, 128, 0)
         Me.shpPenaltyIndicatorVisitor1.FillStyle = Microsoft.VisualBasic.PowerPacks.FillStyle.Solid
         Me.shpPenaltyIndicatorVisitor1.Location = New System.Drawing.Point(808, 211)
         Me.shpPenaltyIndicatorVisitor1.Name = "shpPenaltyIndicatorVisitor1"
-        Me.shpPenaltyIndicatorVisitor1.SelectionColor = System.Drawing.Color.Transparent
         Me.shpPenaltyIndicatorVisitor1.Size = New System.Drawing.Size(20, 20)
         '
         'shpPenaltyIndicatorVisitor2
         '
-        Me.shpPenaltyIndicatorVisitor2.FillColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.shpPenaltyIndicatorVisitor2.FillColor = System.Drawing.Color.FromArgb(255, 128, 0)
         Me.shpPenaltyIndicatorVisitor2.FillStyle = Microsoft.VisualBasic.PowerPacks.FillStyle.Solid
         Me.shpPenaltyIndicatorVisitor2.Location = New System.Drawing.Point(837, 211)
         Me.shpPenaltyIndicatorVisitor2.Name = "shpPenaltyIndicatorVisitor2"
-        Me.shpPenaltyIndicatorVisitor2.SelectionColor = System.Drawing.Color.Transparent
         Me.shpPenaltyIndicatorVisitor2.Size = New System.Drawing.Size(20, 20)
         '
         'shpPenaltyIndicatorHome1
         '
-        Me.shpPenaltyIndicatorHome1.FillColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.shpPenaltyIndicatorHome1.FillColor = System.Drawing.Color.FromArgb(255, 128, 0)
         Me.shpPenaltyIndicatorHome1.FillStyle = Microsoft.VisualBasic.PowerPacks.FillStyle.Solid
         Me.shpPenaltyIndicatorHome1.Location = New System.Drawing.Point(121, 209)
         Me.shpPenaltyIndicatorHome1.Name = "shpPenaltyIndicatorHome1"
-        Me.shpPenaltyIndicatorHome1.SelectionColor = System.Drawing.Color.Transparent
         Me.shpPenaltyIndicatorHome1.Size = New System.Drawing.Size(20, 20)
         '
         'shpPenaltyIndicatorHome2
         '
-        Me.shpPenaltyIndicatorHome2.FillColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.shpPenaltyIndicatorHome2.FillColor = System.Drawing.Color.FromArgb(255, 128, 0)
         Me.shpPenaltyIndicatorHome2.FillStyle = Microsoft.VisualBasic.PowerPacks.FillStyle.Solid
         Me.shpPenaltyIndicatorHome2.Location = New System.Drawing.Point(92, 209)
         Me.shpPenaltyIndicatorHome2.Name = "shpPenaltyIndicatorHome2"
-        Me.shpPenaltyIndicatorHome2.SelectionColor = System.Drawing.Color.Transparent
         Me.shpPenaltyIndicatorHome2.Size = New System.Drawing.Size(20, 20)
         '
         'ShapeContainer1
@@ -137,12 +129,11 @@ Partial Class frmScoreboard
         '
         'lblTeamNameHome
         '
-        Me.lblTeamNameHome.Font = New System.Drawing.Font("Microsoft Sans Serif", 21.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblTeamNameHome.Font = New System.Drawing.Font("Microsoft Sans Serif", 21.75!)
         Me.lblTeamNameHome.ForeColor = System.Drawing.Color.White
         Me.lblTeamNameHome.Location = New System.Drawing.Point(23, 23)
         Me.lblTeamNameHome.Name = "lblTeamNameHome"
         Me.lblTeamNameHome.Size = New System.Drawing.Size(216, 37)
-        Me.lblTeamNameHome.TabIndex = 1
         Me.lblTeamNameHome.Text = "Team 1 Kicks g"
         Me.lblTeamNameHome.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.lblTeamNameHome.UseMnemonic = False
@@ -150,9 +141,8 @@ Partial Class frmScoreboard
         'lednScoreHome
         '
         Me.lednScoreHome.BackColor = System.Drawing.Color.Black
-        Me.lednScoreHome.DigitType = MD.LED.LEDTypeEnum.Segments
         Me.lednScoreHome.FontSize = 75
-        Me.lednScoreHome.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.lednScoreHome.ForeColor = System.Drawing.Color.FromArgb(255, 128, 0)
         Me.lednScoreHome.Location = New System.Drawing.Point(61, 66)
         Me.lednScoreHome.MaxValue = CType(199, Long)
         Me.lednScoreHome.Name = "lednScoreHome"
@@ -160,17 +150,15 @@ Partial Class frmScoreboard
         Me.lednScoreHome.PaddingVertical = 7
         Me.lednScoreHome.Size = New System.Drawing.Size(141, 89)
         Me.lednScoreHome.Spacing = 17
-        Me.lednScoreHome.TabIndex = 2
         Me.lednScoreHome.Text = "199"
         '
         'lblTeamNameVisitor
         '
-        Me.lblTeamNameVisitor.Font = New System.Drawing.Font("Microsoft Sans Serif", 21.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblTeamNameVisitor.Font = New System.Drawing.Font("Microsoft Sans Serif", 21.75!)
         Me.lblTeamNameVisitor.ForeColor = System.Drawing.Color.White
         Me.lblTeamNameVisitor.Location = New System.Drawing.Point(714, 23)
         Me.lblTeamNameVisitor.Name = "lblTeamNameVisitor"
         Me.lblTeamNameVisitor.Size = New System.Drawing.Size(216, 37)
-        Me.lblTeamNameVisitor.TabIndex = 3
         Me.lblTeamNameVisitor.Text = "Team 1 Kicks g"
         Me.lblTeamNameVisitor.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.lblTeamNameVisitor.UseMnemonic = False
@@ -178,9 +166,8 @@ Partial Class frmScoreboard
         'lednScoreVisitor
         '
         Me.lednScoreVisitor.BackColor = System.Drawing.Color.Black
-        Me.lednScoreVisitor.DigitType = MD.LED.LEDTypeEnum.Segments
         Me.lednScoreVisitor.FontSize = 75
-        Me.lednScoreVisitor.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.lednScoreVisitor.ForeColor = System.Drawing.Color.FromArgb(255, 128, 0)
         Me.lednScoreVisitor.Location = New System.Drawing.Point(752, 66)
         Me.lednScoreVisitor.MaxValue = CType(199, Long)
         Me.lednScoreVisitor.Name = "lednScoreVisitor"
@@ -188,13 +175,11 @@ Partial Class frmScoreboard
         Me.lednScoreVisitor.PaddingVertical = 7
         Me.lednScoreVisitor.Size = New System.Drawing.Size(141, 89)
         Me.lednScoreVisitor.Spacing = 17
-        Me.lednScoreVisitor.TabIndex = 4
         Me.lednScoreVisitor.Text = "199"
         '
         'ledtPeriodTime
         '
         Me.ledtPeriodTime.BackColor = System.Drawing.Color.Black
-        Me.ledtPeriodTime.DigitType = MD.LED.LEDTypeEnum.Segments
         Me.ledtPeriodTime.FontSize = 80
         Me.ledtPeriodTime.ForeColor = System.Drawing.Color.Red
         Me.ledtPeriodTime.Location = New System.Drawing.Point(347, 30)
@@ -207,7 +192,6 @@ Partial Class frmScoreboard
         Me.ledtPeriodTime.ShowSeparators = True
         Me.ledtPeriodTime.Size = New System.Drawing.Size(257, 110)
         Me.ledtPeriodTime.Spacing = 18
-        Me.ledtPeriodTime.TabIndex = 5
         Me.ledtPeriodTime.Text = "59:59"
         Me.ledtPeriodTime.TextMode = MD.LED.LEDTime.TextModeEnum.Interpreted
         '
@@ -215,68 +199,58 @@ Partial Class frmScoreboard
         '
         Me.lblTimeout.AutoSize = True
         Me.lblTimeout.BackColor = System.Drawing.Color.Black
-        Me.lblTimeout.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblTimeout.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
         Me.lblTimeout.ForeColor = System.Drawing.Color.Red
         Me.lblTimeout.Location = New System.Drawing.Point(610, 120)
         Me.lblTimeout.Name = "lblTimeout"
         Me.lblTimeout.Size = New System.Drawing.Size(30, 20)
-        Me.lblTimeout.TabIndex = 6
         Me.lblTimeout.Text = "TO"
         Me.lblTimeout.TextAlign = System.Drawing.ContentAlignment.TopCenter
         Me.lblTimeout.Visible = False
         '
         'lblGoalHome
         '
-        Me.lblGoalHome.Font = New System.Drawing.Font("Microsoft Sans Serif", 21.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblGoalHome.Font = New System.Drawing.Font("Microsoft Sans Serif", 21.75!)
         Me.lblGoalHome.ForeColor = System.Drawing.Color.White
         Me.lblGoalHome.Location = New System.Drawing.Point(316, 176)
         Me.lblGoalHome.Name = "lblGoalHome"
         Me.lblGoalHome.Size = New System.Drawing.Size(106, 33)
-        Me.lblGoalHome.TabIndex = 7
         Me.lblGoalHome.Text = "GOAL"
         Me.lblGoalHome.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.lblGoalHome.UseMnemonic = False
         '
         'lblGoalVisitor
         '
-        Me.lblGoalVisitor.Font = New System.Drawing.Font("Microsoft Sans Serif", 21.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblGoalVisitor.Font = New System.Drawing.Font("Microsoft Sans Serif", 21.75!)
         Me.lblGoalVisitor.ForeColor = System.Drawing.Color.White
         Me.lblGoalVisitor.Location = New System.Drawing.Point(530, 176)
         Me.lblGoalVisitor.Name = "lblGoalVisitor"
         Me.lblGoalVisitor.Size = New System.Drawing.Size(106, 33)
-        Me.lblGoalVisitor.TabIndex = 8
         Me.lblGoalVisitor.Text = "GOAL"
         Me.lblGoalVisitor.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.lblGoalVisitor.UseMnemonic = False
         '
         'lblPenaltyIndicatorsHome
         '
-        Me.lblPenaltyIndicatorsHome.Font = New System.Drawing.Font("Microsoft Sans Serif", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblPenaltyIndicatorsHome.Font = New System.Drawing.Font("Microsoft Sans Serif", 18.0!)
         Me.lblPenaltyIndicatorsHome.ForeColor = System.Drawing.Color.White
         Me.lblPenaltyIndicatorsHome.Location = New System.Drawing.Point(151, 206)
         Me.lblPenaltyIndicatorsHome.Name = "lblPenaltyIndicatorsHome"
         Me.lblPenaltyIndicatorsHome.Size = New System.Drawing.Size(123, 29)
-        Me.lblPenaltyIndicatorsHome.TabIndex = 9
         Me.lblPenaltyIndicatorsHome.Text = "Penalty"
         Me.lblPenaltyIndicatorsHome.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.lblPenaltyIndicatorsHome.UseMnemonic = False
         '
         'lblPenaltyIndicatorsVisitor
         '
-        Me.lblPenaltyIndicatorsVisitor.Font = New System.Drawing.Font("Microsoft Sans Serif", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblPenaltyIndicatorsVisitor.Font = New System.Drawing.Font("Microsoft Sans Serif", 18.0!)
         Me.lblPenaltyIndicatorsVisitor.ForeColor = System.Drawing.Color.White
         Me.lblPenaltyIndicatorsVisitor.Location = New System.Drawing.Point(678, 206)
         Me.lblPenaltyIndicatorsVisitor.Name = "lblPenaltyIndicatorsVisitor"
         Me.lblPenaltyIndicatorsVisitor.Size = New System.Drawing.Size(123, 29)
-        Me.lblPenaltyIndicatorsVisitor.TabIndex = 10
         Me.lblPenaltyIndicatorsVisitor.Text = "Penalty"
         Me.lblPenaltyIndicatorsVisitor.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.lblPenaltyIndicatorsVisitor.UseMnemonic = False
         '
         'ledtPenaltyTimeHome1
         '
         Me.ledtPenaltyTimeHome1.BackColor = System.Drawing.Color.Black
-        Me.ledtPenaltyTimeHome1.DigitType = MD.LED.LEDTypeEnum.Segments
         Me.ledtPenaltyTimeHome1.FontSize = 90
         Me.ledtPenaltyTimeHome1.ForeColor = System.Drawing.Color.Red
         Me.ledtPenaltyTimeHome1.Location = New System.Drawing.Point(47, 257)
@@ -289,14 +263,12 @@ Partial Class frmScoreboard
         Me.ledtPenaltyTimeHome1.ShowSeparators = True
         Me.ledtPenaltyTimeHome1.Size = New System.Drawing.Size(210, 110)
         Me.ledtPenaltyTimeHome1.Spacing = 10
-        Me.ledtPenaltyTimeHome1.TabIndex = 11
         Me.ledtPenaltyTimeHome1.Text = "9:23"
         Me.ledtPenaltyTimeHome1.TextMode = MD.LED.LEDTime.TextModeEnum.Interpreted
         '
         'ledtPenaltyTimeHome2
         '
         Me.ledtPenaltyTimeHome2.BackColor = System.Drawing.Color.Black
-        Me.ledtPenaltyTimeHome2.DigitType = MD.LED.LEDTypeEnum.Segments
         Me.ledtPenaltyTimeHome2.FontSize = 90
         Me.ledtPenaltyTimeHome2.ForeColor = System.Drawing.Color.Red
         Me.ledtPenaltyTimeHome2.Location = New System.Drawing.Point(47, 385)
@@ -309,14 +281,12 @@ Partial Class frmScoreboard
         Me.ledtPenaltyTimeHome2.ShowSeparators = True
         Me.ledtPenaltyTimeHome2.Size = New System.Drawing.Size(210, 110)
         Me.ledtPenaltyTimeHome2.Spacing = 10
-        Me.ledtPenaltyTimeHome2.TabIndex = 12
         Me.ledtPenaltyTimeHome2.Text = "9:23"
         Me.ledtPenaltyTimeHome2.TextMode = MD.LED.LEDTime.TextModeEnum.Interpreted
         '
         'ledtPenaltyTimeVisitor1
         '
         Me.ledtPenaltyTimeVisitor1.BackColor = System.Drawing.Color.Black
-        Me.ledtPenaltyTimeVisitor1.DigitType = MD.LED.LEDTypeEnum.Segments
         Me.ledtPenaltyTimeVisitor1.FontSize = 90
         Me.ledtPenaltyTimeVisitor1.ForeColor = System.Drawing.Color.Red
         Me.ledtPenaltyTimeVisitor1.Location = New System.Drawing.Point(696, 257)
@@ -329,14 +299,12 @@ Partial Class frmScoreboard
         Me.ledtPenaltyTimeVisitor1.ShowSeparators = True
         Me.ledtPenaltyTimeVisitor1.Size = New System.Drawing.Size(210, 110)
         Me.ledtPenaltyTimeVisitor1.Spacing = 10
-        Me.ledtPenaltyTimeVisitor1.TabIndex = 13
         Me.ledtPenaltyTimeVisitor1.Text = "9:23"
         Me.ledtPenaltyTimeVisitor1.TextMode = MD.LED.LEDTime.TextModeEnum.Interpreted
         '
         'ledtPenaltyTimeVisitor2
         '
         Me.ledtPenaltyTimeVisitor2.BackColor = System.Drawing.Color.Black
-        Me.ledtPenaltyTimeVisitor2.DigitType = MD.LED.LEDTypeEnum.Segments
         Me.ledtPenaltyTimeVisitor2.FontSize = 90
         Me.ledtPenaltyTimeVisitor2.ForeColor = System.Drawing.Color.Red
         Me.ledtPenaltyTimeVisitor2.Location = New System.Drawing.Point(696, 385)
@@ -349,16 +317,14 @@ Partial Class frmScoreboard
         Me.ledtPenaltyTimeVisitor2.ShowSeparators = True
         Me.ledtPenaltyTimeVisitor2.Size = New System.Drawing.Size(210, 110)
         Me.ledtPenaltyTimeVisitor2.Spacing = 10
-        Me.ledtPenaltyTimeVisitor2.TabIndex = 14
         Me.ledtPenaltyTimeVisitor2.Text = "9:23"
         Me.ledtPenaltyTimeVisitor2.TextMode = MD.LED.LEDTime.TextModeEnum.Interpreted
         '
         'lednPeriod
         '
         Me.lednPeriod.BackColor = System.Drawing.Color.Black
-        Me.lednPeriod.DigitType = MD.LED.LEDTypeEnum.Segments
         Me.lednPeriod.FontSize = 80
-        Me.lednPeriod.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.lednPeriod.ForeColor = System.Drawing.Color.FromArgb(0, 192, 0)
         Me.lednPeriod.Location = New System.Drawing.Point(416, 270)
         Me.lednPeriod.MaxValue = CType(9, Long)
         Me.lednPeriod.Name = "lednPeriod"
@@ -366,20 +332,17 @@ Partial Class frmScoreboard
         Me.lednPeriod.PaddingVertical = 10
         Me.lednPeriod.Size = New System.Drawing.Size(120, 170)
         Me.lednPeriod.Spacing = 10
-        Me.lednPeriod.TabIndex = 15
         Me.lednPeriod.Text = "9"
         '
         'lblPeriod
         '
-        Me.lblPeriod.Font = New System.Drawing.Font("Microsoft Sans Serif", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblPeriod.Font = New System.Drawing.Font("Microsoft Sans Serif", 18.0!)
         Me.lblPeriod.ForeColor = System.Drawing.Color.White
         Me.lblPeriod.Location = New System.Drawing.Point(398, 448)
         Me.lblPeriod.Name = "lblPeriod"
         Me.lblPeriod.Size = New System.Drawing.Size(156, 35)
-        Me.lblPeriod.TabIndex = 16
         Me.lblPeriod.Text = "PERIODg"
         Me.lblPeriod.TextAlign = System.Drawing.ContentAlignment.TopCenter
-        Me.lblPeriod.UseMnemonic = False
         '
         'tmrClock
         '

@@ -12,38 +12,23 @@ Namespace MD.Common
         End Class
 
         Private ReadOnly m_oForm As Form
-        Private ReadOnly m_oExclude As New List(Of Control)
         Private ReadOnly m_oRecords As New List(Of Record)
         Private m_oBaseSize As Size
 
-        ''' <summary>oExclude: Nothing, a Control or a list of controls that are left as they are.</summary>
-        Public Sub New(oForm As Form, oExclude As Object)
+        ''' <summary>The callers pass Nothing for oUnused.</summary>
+        Public Sub New(oForm As Form, oUnused As Object)
             m_oForm = oForm
-            If TypeOf oExclude Is Control Then
-                m_oExclude.Add(CType(oExclude, Control))
-            ElseIf TypeOf oExclude Is IEnumerable(Of Control) Then
-                m_oExclude.AddRange(CType(oExclude, IEnumerable(Of Control)))
-            End If
         End Sub
 
         Public Sub RecordProps()
             m_oRecords.Clear()
             m_oBaseSize = m_oForm.ClientSize
-            RecordChildren(m_oForm)
-        End Sub
-
-        ' Only plain containers' children: composite controls such as NumericUpDown lay out their own.
-        Private Sub RecordChildren(oParent As Control)
-            For Each oControl As Control In oParent.Controls
-                If m_oExclude.Contains(oControl) Then Continue For
+            For Each oControl As Control In m_oForm.Controls
                 m_oRecords.Add(New Record With {.oControl = oControl, .rBounds = oControl.Bounds, .sngFontSize = oControl.Font.Size})
                 If TypeOf oControl Is ShapeContainer Then
                     For Each oShape In CType(oControl, ShapeContainer).Shapes
                         m_oRecords.Add(New Record With {.oShape = oShape, .rBounds = oShape.Bounds})
                     Next
-                ElseIf TypeOf oControl Is Panel OrElse TypeOf oControl Is GroupBox OrElse TypeOf oControl Is TabControl OrElse
-                       TypeOf oControl Is SplitContainer OrElse TypeOf oControl Is UserControl Then
-                    RecordChildren(oControl)
                 End If
             Next
         End Sub
@@ -102,12 +87,9 @@ Namespace MD.Common
             Dim iX, iY, iW, iH As Integer
             If Not (Integer.TryParse(GetSetting(m_sApp, m_sWindow, "Left", ""), iX) AndAlso Integer.TryParse(GetSetting(m_sApp, m_sWindow, "Top", ""), iY) AndAlso
                     Integer.TryParse(GetSetting(m_sApp, m_sWindow, "Width", ""), iW) AndAlso Integer.TryParse(GetSetting(m_sApp, m_sWindow, "Height", ""), iH)) Then Return
-            Dim r As New Rectangle(iX, iY, iW, iH)
-            ' A place on no screen any more (a screen removed) keeps the size only.
-            If Not Screen.AllScreens.Any(Function(s) s.WorkingArea.IntersectsWith(r)) Then r.Location = m_oForm.Location
             m_oForm.StartPosition = FormStartPosition.Manual
             m_oForm.WindowState = FormWindowState.Normal
-            m_oForm.Bounds = r
+            m_oForm.Bounds = New Rectangle(iX, iY, iW, iH)
             If GetSetting(m_sApp, m_sWindow, "Maximized", "False") = CStr(True) Then m_oForm.WindowState = FormWindowState.Maximized
         End Sub
 
@@ -133,22 +115,18 @@ Namespace MD.Common
     ''' <summary>Holds a control's layout while many changes are made, then repaints it once.</summary>
     Public Class RedrawCover
         Private ReadOnly m_oControl As Control
-        Private m_iDepth As Integer
 
         Public Sub New(oControl As Control)
             m_oControl = oControl
         End Sub
 
         Public Sub Cover()
-            m_iDepth += 1
             m_oControl.SuspendLayout()
         End Sub
 
         Public Sub Uncover()
-            If m_iDepth = 0 Then Return
-            m_iDepth -= 1
             m_oControl.ResumeLayout(True)
-            If m_iDepth = 0 Then m_oControl.Invalidate(True)
+            m_oControl.Invalidate(True)
         End Sub
     End Class
 

@@ -22,8 +22,6 @@ Namespace MD.LED
                      ControlStyles.ResizeRedraw Or ControlStyles.Selectable, True)
             BackColor = Color.Black
             ForeColor = Color.Red
-            ' Focus comes by a click alone, so no display is entered at start.
-            TabStop = False
         End Sub
 
         Public Property DigitType As LEDTypeEnum
