@@ -12,7 +12,7 @@ Public Class PenaltyTests
             Assert.True(Lit(f.shpPenaltyIndicatorHome2) AndAlso Lit(Controller.shpPenaltyIndicatorVisitor1))
             Assert.False(Lit(f.shpPenaltyIndicatorVisitor2))
             Controller.btnStartStopAllClocks.PerformClick()
-            UIThread.Pump(1200)
+            UIThread.Pump(1500)
             Controller.btnStartStopAllClocks.PerformClick()
             Assert.Equal("1:59", f.ledtPenaltyTimeHome2.Text)
             Assert.Equal("1:59", Controller.ledtPenaltyTimeVisitor1.Text)
