@@ -7,7 +7,7 @@ Friend Class LoopingSound
     Friend Playing As Boolean
 
     Friend Sub New(ByVal sFile As String)
-        MyBase.New(IO.Path.Combine(IO.Path.Combine(My.Application.Info.DirectoryPath, "Sounds"), sFile))
+        MyBase.New(IO.Path.Combine(My.Application.Info.DirectoryPath, "Sounds", sFile))
     End Sub
 
     ''' <summary>
