@@ -9,7 +9,7 @@ Namespace MD.Options
     Public Class TimeSelect
         Inherits UserControl
         Private ReadOnly m_oLabel As New Label With {.AutoSize = False, .TextAlign = ContentAlignment.MiddleLeft}
-        Private ReadOnly m_oBoxes() As NumericUpDown = {New NumericUpDown, New NumericUpDown, New NumericUpDown}
+        Private ReadOnly m_oBoxes() As NumericUpDown = {New NumberBox, New NumberBox, New NumberBox}
         Private ReadOnly m_lBoxWidths() As Long = {40, 40, 40}
         Private m_lLabelWidth As Long = 60
 
@@ -140,5 +140,33 @@ Namespace MD.Options
                 x += CInt(m_lBoxWidths(i)) + 2
             Next
         End Sub
+
+        ''' <summary>
+        ''' A NumericUpDown that works around two faults of Mono's own:
+        ''' - UpdateEditText marks the text that it sets so that its TextChanged is not taken as typing, but keeps the
+        '''   mark when the text stays the same. The user's next keystroke then only cleared the mark, so Value kept the
+        '''   old number. The mark is cleared once the box has set its text.
+        ''' - A click exactly at the end of the text puts the caret one place past it, and typing or Backspace there
+        '''   throws in Mono's TextBox. After a click the selection is kept within the text.
+        ''' </summary>
+        Private Class NumberBox
+            Inherits NumericUpDown
+
+            Public Sub New()
+                Dim oText As TextBox = Controls.OfType(Of TextBox)().First()
+                AddHandler oText.MouseUp,
+                    Sub()
+                        If oText.SelectionStart + oText.SelectionLength > oText.TextLength Then
+                            Dim iStart = Math.Min(oText.SelectionStart, oText.TextLength)
+                            oText.Select(iStart, oText.TextLength - iStart)
+                        End If
+                    End Sub
+            End Sub
+
+            Protected Overrides Sub UpdateEditText()
+                MyBase.UpdateEditText()
+                ChangingText = False
+            End Sub
+        End Class
     End Class
 End Namespace

@@ -17,6 +17,34 @@ Public Class PenaltyTests
             Assert.Equal("1:59", f.ledtPenaltyTimeHome2.Text)
             Assert.Equal("1:59", Controller.ledtPenaltyTimeVisitor1.Text)
             Assert.Equal("2:00", Controller.dgvPenaltyListHome.Rows(2).Cells(1).Value)
+            Controller.dgvPenaltyListHome.Rows(0).Selected = True
+            Controller.btnEditPenaltyHome.PerformClick()
+            Assert.Equal(TimeSpan.Parse("0:01:59"), Controller.tsPenaltyEditTime.Time)
+        End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' A click anywhere on the narrow minutes box, End, Backspace and a digit, then the seconds typed.
+    ''' The clicks alternate between top and bottom, so that no two count as a double click.
+    ''' </summary>
+    <Fact>
+    Public Sub PenaltyEditedByClicksAndTyping()
+        UIThread.Run(Sub()
+            Dim f = Start()
+            Controller.btnNewPenaltyHome.PerformClick()
+            Controller.dgvPenaltyListHome.Rows(0).Selected = True
+            Controller.btnEditPenaltyHome.PerformClick()
+            Dim oMinutes = TimeBox(Controller.tsPenaltyEditTime, 1)
+            For x As Integer = 0 To oMinutes.Width
+                MouseDown(oMinutes, x, If(x Mod 2 = 0, 1, oMinutes.Height - 2))
+                MouseUp(oMinutes)
+                SendKey(oMinutes, &H100, Keys.End)
+                SendKey(oMinutes, &H102, 8)
+                SendKey(oMinutes, &H102, AscW("1"))
+            Next
+            TypeOver(TimeBox(Controller.tsPenaltyEditTime, 2), "10")
+            Controller.btnPenaltyEditSave.PerformClick()
+            Assert.Equal("1:10", f.ledtPenaltyTimeHome1.Text)
         End Sub)
     End Sub
 

@@ -23,7 +23,7 @@ Friend Module Program
         End Get
     End Property
 
-    Private Sub Raise(ByVal oControl As Control, ByVal sMethod As String, ByVal e As EventArgs)
+    Private Sub Raise(ByVal oControl As Control, ByVal sMethod As String, ByVal e As Object)
         Dim oMethod = GetType(Control).GetMethod(sMethod, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
         Try
             oMethod.Invoke(oControl, New Object() {e})
@@ -66,6 +66,31 @@ Friend Module Program
 
     Friend Sub KeyUp(ByVal oForm As Form, ByVal eKey As Keys)
         Raise(oForm, "OnKeyUp", New KeyEventArgs(eKey))
+    End Sub
+
+    ''' <summary>
+    ''' The text box of a time input's box iBox (0 hours, 1 minutes, 2 seconds).
+    ''' </summary>
+    Friend Function TimeBox(ByVal tsInput As MD.Options.TimeSelect, ByVal iBox As Integer) As TextBox
+        Return tsInput.Controls.OfType(Of NumericUpDown)()(iBox).Controls.OfType(Of TextBox)().First()
+    End Function
+
+    ''' <summary>
+    ''' A key message to oControl as the keyboard sends it: WM_KEYDOWN (&amp;H100) with a key code,
+    ''' WM_CHAR (&amp;H102) with a character.
+    ''' </summary>
+    Friend Sub SendKey(ByVal oControl As Control, ByVal iMsg As Integer, ByVal iKey As Integer)
+        Raise(oControl, "WndProc", Message.Create(oControl.Handle, iMsg, New IntPtr(iKey), IntPtr.Zero))
+    End Sub
+
+    ''' <summary>
+    ''' Types sText over the whole text of oText, as after Shift+Home.
+    ''' </summary>
+    Friend Sub TypeOver(ByVal oText As TextBox, ByVal sText As String)
+        oText.SelectAll()
+        For Each c As Char In sText
+            SendKey(oText, &H102, AscW(c))
+        Next
     End Sub
 
     Friend Function Lit(ByVal oLamp As Microsoft.VisualBasic.PowerPacks.OvalShape) As Boolean
