@@ -38,7 +38,14 @@ Friend Class CountdownClock
     ''' "m:ss", with the seconds rounded up, so 0:00 shows only once the time is over.
     ''' </summary>
     Friend Shared Function Format(ByVal tsTime As TimeSpan) As String
-        Dim iSeconds As Integer = CInt(Math.Ceiling(tsTime.TotalSeconds))
+        Dim iSeconds As Integer = CInt(RoundUp(tsTime).TotalSeconds)
         Return String.Format("{0}:{1:00}", iSeconds \ 60, iSeconds Mod 60)
+    End Function
+
+    ''' <summary>
+    ''' The time rounded up to whole seconds, as Format shows it.
+    ''' </summary>
+    Friend Shared Function RoundUp(ByVal tsTime As TimeSpan) As TimeSpan
+        Return TimeSpan.FromSeconds(Math.Ceiling(tsTime.TotalSeconds))
     End Function
 End Class

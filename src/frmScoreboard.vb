@@ -349,7 +349,7 @@ Friend Class frmScoreboard
     Friend Sub EditPenalty(ByVal dgvList As DataGridView)
         If dgvList.SelectedRows.Count > 0 Then
             m_oEditRow = dgvList.SelectedRows(0)
-            frmController.tsPenaltyEditTime.Time = TimeSpan.FromSeconds(Math.Ceiling(CType(m_oEditRow.Tag, TimeSpan).TotalSeconds))
+            frmController.tsPenaltyEditTime.Time = CountdownClock.RoundUp(CType(m_oEditRow.Tag, TimeSpan))
         End If
     End Sub
 
