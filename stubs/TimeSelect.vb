@@ -147,20 +147,42 @@ Namespace MD.Options
         '''   mark when the text stays the same. The user's next keystroke then only cleared the mark, so Value kept the
         '''   old number. The mark is cleared once the box has set its text.
         ''' - A click exactly at the end of the text puts the caret one place past it, and typing or Backspace there
-        '''   throws in Mono's TextBox. After a click the selection is kept within the text.
+        '''   throws in Mono's TextBox; a double or triple click there throws at once. After a click the selection is kept
+        '''   within the text, and a press on the focused box within the double-click time of the last one that reached the
+        '''   TextBox selects the whole number (as Mono's double-click would) without reaching it.
         ''' </summary>
         Private Class NumberBox
             Inherits NumericUpDown
+            Implements IMessageFilter
+            Private ReadOnly m_oText As TextBox = Controls.OfType(Of TextBox)().First()
+            Private m_dLastPress As Date
 
             Public Sub New()
-                Dim oText As TextBox = Controls.OfType(Of TextBox)().First()
-                AddHandler oText.MouseUp,
+                Application.AddMessageFilter(Me)
+                AddHandler m_oText.MouseUp,
                     Sub()
-                        If oText.SelectionStart + oText.SelectionLength > oText.TextLength Then
-                            Dim iStart = Math.Min(oText.SelectionStart, oText.TextLength)
-                            oText.Select(iStart, oText.TextLength - iStart)
+                        If m_oText.SelectionStart + m_oText.SelectionLength > m_oText.TextLength Then
+                            Dim iStart = Math.Min(m_oText.SelectionStart, m_oText.TextLength)
+                            m_oText.Select(iStart, m_oText.TextLength - iStart)
                         End If
                     End Sub
+            End Sub
+
+            Private Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
+                Const WM_LBUTTONDOWN = &H201, WM_LBUTTONDBLCLK = &H203
+                If (m.Msg <> WM_LBUTTONDOWN AndAlso m.Msg <> WM_LBUTTONDBLCLK) OrElse Not m_oText.IsHandleCreated OrElse
+                    m.HWnd <> m_oText.Handle Then Return False
+                If m_oText.Focused AndAlso (Date.Now - m_dLastPress).TotalMilliseconds <= SystemInformation.DoubleClickTime Then
+                    m_oText.SelectAll()
+                    Return True
+                End If
+                m_dLastPress = Date.Now
+                Return False
+            End Function
+
+            Protected Overrides Sub Dispose(disposing As Boolean)
+                Application.RemoveMessageFilter(Me)
+                MyBase.Dispose(disposing)
             End Sub
 
             Protected Overrides Sub UpdateEditText()

@@ -48,6 +48,27 @@ Public Class PenaltyTests
         End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Double presses at every point of the narrow minutes box, then a digit typed over the whole number.
+    ''' </summary>
+    <Fact>
+    Public Sub PenaltyEditedAfterDoublePresses()
+        UIThread.Run(Sub()
+            Dim f = Start()
+            Controller.btnNewPenaltyHome.PerformClick()
+            Controller.dgvPenaltyListHome.Rows(0).Selected = True
+            Controller.btnEditPenaltyHome.PerformClick()
+            Dim oMinutes = TimeBox(Controller.tsPenaltyEditTime, 1)
+            For x As Integer = 0 To oMinutes.Width
+                Press(oMinutes, x, 1)
+                Press(oMinutes, x, 1)
+            Next
+            SendKey(oMinutes, &H102, AscW("1"))
+            Controller.btnPenaltyEditSave.PerformClick()
+            Assert.Equal("1:00", f.ledtPenaltyTimeHome1.Text)
+        End Sub)
+    End Sub
+
     <Fact>
     Public Sub EditedPenaltyExpiresAndTheNextMovesUp()
         UIThread.Run(Sub()

@@ -39,6 +39,16 @@ Friend Module Program
         Raise(oControl, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
     End Sub
 
+    ''' <summary>
+    ''' A left press and release on oControl at (x, y) as the message loop hands them on: the press to the message
+    ''' filters first.
+    ''' </summary>
+    Friend Sub Press(ByVal oControl As Control, ByVal x As Integer, ByVal y As Integer)
+        Dim mDown = Message.Create(oControl.Handle, &H201, New IntPtr(1), New IntPtr(y << 16 Or x))
+        If Not Application.FilterMessage(mDown) Then Raise(oControl, "WndProc", mDown)
+        Raise(oControl, "WndProc", Message.Create(oControl.Handle, &H202, IntPtr.Zero, New IntPtr(y << 16 Or x)))
+    End Sub
+
     Friend Sub MouseUp(ByVal oControl As Control)
         Raise(oControl, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
     End Sub
