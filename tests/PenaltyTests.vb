@@ -24,8 +24,9 @@ Public Class PenaltyTests
     End Sub
 
     ''' <summary>
-    ''' A click anywhere on the narrow minutes box, End, Backspace and a digit, then the seconds typed.
-    ''' The clicks alternate between top and bottom, so that no two count as a double click.
+    ''' Across the narrow minutes box: a click anywhere, End, Backspace and a digit; then double presses, as the
+    ''' message loop hands them on, and a digit typed over the whole number; then the seconds typed.
+    ''' The single clicks alternate between top and bottom, so that no two count as a double click.
     ''' </summary>
     <Fact>
     Public Sub PenaltyEditedByClicksAndTyping()
@@ -42,30 +43,14 @@ Public Class PenaltyTests
                 SendKey(oMinutes, &H102, 8)
                 SendKey(oMinutes, &H102, AscW("1"))
             Next
-            TypeOver(TimeBox(Controller.tsPenaltyEditTime, 2), "10")
-            Controller.btnPenaltyEditSave.PerformClick()
-            Assert.Equal("1:10", f.ledtPenaltyTimeHome1.Text)
-        End Sub)
-    End Sub
-
-    ''' <summary>
-    ''' Double presses at every point of the narrow minutes box, then a digit typed over the whole number.
-    ''' </summary>
-    <Fact>
-    Public Sub PenaltyEditedAfterDoublePresses()
-        UIThread.Run(Sub()
-            Dim f = Start()
-            Controller.btnNewPenaltyHome.PerformClick()
-            Controller.dgvPenaltyListHome.Rows(0).Selected = True
-            Controller.btnEditPenaltyHome.PerformClick()
-            Dim oMinutes = TimeBox(Controller.tsPenaltyEditTime, 1)
             For x As Integer = 0 To oMinutes.Width
                 Press(oMinutes, x, 1)
                 Press(oMinutes, x, 1)
             Next
             SendKey(oMinutes, &H102, AscW("1"))
+            TypeOver(TimeBox(Controller.tsPenaltyEditTime, 2), "10")
             Controller.btnPenaltyEditSave.PerformClick()
-            Assert.Equal("1:00", f.ledtPenaltyTimeHome1.Text)
+            Assert.Equal("1:10", f.ledtPenaltyTimeHome1.Text)
         End Sub)
     End Sub
 
