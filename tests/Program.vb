@@ -44,9 +44,10 @@ Friend Module Program
     ''' filters first.
     ''' </summary>
     Friend Sub Press(ByVal oControl As Control, ByVal x As Integer, ByVal y As Integer)
-        Dim mDown = Message.Create(oControl.Handle, &H201, New IntPtr(1), New IntPtr(y << 16 Or x))
+        Dim pPoint = New IntPtr(y << 16 Or x)
+        Dim mDown = Message.Create(oControl.Handle, &H201, New IntPtr(1), pPoint)
         If Not Application.FilterMessage(mDown) Then Raise(oControl, "WndProc", mDown)
-        Raise(oControl, "WndProc", Message.Create(oControl.Handle, &H202, IntPtr.Zero, New IntPtr(y << 16 Or x)))
+        Raise(oControl, "WndProc", Message.Create(oControl.Handle, &H202, IntPtr.Zero, pPoint))
     End Sub
 
     Friend Sub MouseUp(ByVal oControl As Control)
