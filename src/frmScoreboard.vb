@@ -13,6 +13,7 @@ Friend Class frmScoreboard
     Private Const cMaxScore As Integer = 199
     Private Const cMaxPeriod As Integer = 9
     Private Shared ReadOnly cTimeoutLength As TimeSpan = TimeSpan.FromSeconds(30)
+    Private Shared ReadOnly cMaxPenalty As TimeSpan = New TimeSpan(0, 9, 59)
 
     Private m_oStretch As Stretch
     Private m_oWindowState As MD.Common.WindowState
@@ -26,7 +27,7 @@ Friend Class frmScoreboard
     Private WithEvents m_oTimeout As New CountdownClock
     Private m_bPenaltiesRunning As Boolean
     Private m_bShowTimeOfDay As Boolean
-    Private m_dtLastTick As DateTime = DateTime.Now
+    Private m_dtLastTick As DateTime = DateTime.UtcNow
     Private m_iScoreHome As Integer
     Private m_iScoreVisitor As Integer
     Private m_iPeriod As Integer
@@ -192,7 +193,7 @@ Friend Class frmScoreboard
     End Sub
 
     Private Sub tmrClock_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrClock.Tick
-        Dim dtNow As DateTime = DateTime.Now
+        Dim dtNow As DateTime = DateTime.UtcNow
         Dim tsElapsed As TimeSpan = dtNow - m_dtLastTick
         m_dtLastTick = dtNow
         hPeriodTime.Tick(tsElapsed)
@@ -374,7 +375,9 @@ Friend Class frmScoreboard
     Private Sub ChangePenalty(ByVal dgvList As DataGridView, ByVal iIndex As Integer, ByVal tsStep As TimeSpan)
         If iIndex < dgvList.Rows.Count Then
             Dim oRow As DataGridViewRow = dgvList.Rows(iIndex)
-            SetPenaltyTime(oRow, CType(oRow.Tag, TimeSpan) + tsStep)
+            Dim tsTime As TimeSpan = CType(oRow.Tag, TimeSpan) + tsStep
+            ' A penalty clock shows 0:00 to 9:59, the times a penalty can be given or edited to.
+            SetPenaltyTime(oRow, If(tsTime < TimeSpan.Zero, TimeSpan.Zero, If(tsTime > cMaxPenalty, cMaxPenalty, tsTime)))
             ShowPenalties()
         End If
     End Sub

@@ -114,6 +114,10 @@ Public Class PenaltyTests
             ClickOn(Controller.ledtPenaltyTimeVisitor1)
             KeyDown(Controller, Keys.Up)
             Assert.Equal("2:01", f.ledtPenaltyTimeVisitor1.Text)
+            For i = 1 To 480 : KeyDown(Controller, Keys.Up) : Next
+            Assert.Equal("9:59", f.ledtPenaltyTimeVisitor1.Text)
+            For i = 1 To 600 : KeyDown(Controller, Keys.Down) : Next
+            Assert.Equal("0:00", Controller.dgvPenaltyListVisitor.Rows(0).Cells(1).Value)
             ClickOn(Controller.ledtPenaltyTimeVisitor2)
             KeyDown(Controller, Keys.Down)
             Assert.Equal(1, Controller.dgvPenaltyListVisitor.Rows.Count)
