@@ -13,6 +13,7 @@ Friend Class frmScoreboard
     Private Const cMaxScore As Integer = 199
     Private Const cMaxPeriod As Integer = 9
     Private Shared ReadOnly cTimeoutLength As TimeSpan = TimeSpan.FromSeconds(30)
+    Private Shared ReadOnly cMaxPeriodTime As TimeSpan = New TimeSpan(0, 99, 59)
     Private Shared ReadOnly cMaxPenalty As TimeSpan = New TimeSpan(0, 9, 59)
 
     Private m_oStretch As Stretch
@@ -147,7 +148,7 @@ Friend Class frmScoreboard
 
     ''' <summary>
     ''' Up and Down change the display that frmController.MyHighlight frames: a score or the period
-    ''' by one, a clock by one second.
+    ''' by one, a clock by one second, each within what its display shows.
     ''' </summary>
     Private Sub ChangeHighlighted(ByVal iStep As Integer)
         Dim oElement As Control = frmController.MyHighlight.Element
@@ -160,7 +161,7 @@ Friend Class frmScoreboard
             ElseIf oElement Is .lednPeriod Then
                 SetPeriod(m_iPeriod + iStep)
             ElseIf oElement Is .ledtPeriodTime Then
-                hPeriodTime.Time += tsStep
+                hPeriodTime.Time = If(hPeriodTime.Time + tsStep > cMaxPeriodTime, cMaxPeriodTime, hPeriodTime.Time + tsStep)
             ElseIf oElement Is .ledtPenaltyTimeHome1 Then
                 ChangePenalty(.dgvPenaltyListHome, 0, tsStep)
             ElseIf oElement Is .ledtPenaltyTimeHome2 Then
@@ -376,7 +377,6 @@ Friend Class frmScoreboard
         If iIndex < dgvList.Rows.Count Then
             Dim oRow As DataGridViewRow = dgvList.Rows(iIndex)
             Dim tsTime As TimeSpan = CType(oRow.Tag, TimeSpan) + tsStep
-            ' A penalty clock shows 0:00 to 9:59, the times a penalty can be given or edited to.
             SetPenaltyTime(oRow, If(tsTime < TimeSpan.Zero, TimeSpan.Zero, If(tsTime > cMaxPenalty, cMaxPenalty, tsTime)))
             ShowPenalties()
         End If
