@@ -161,7 +161,8 @@ Friend Class frmScoreboard
             ElseIf oElement Is .lednPeriod Then
                 SetPeriod(m_iPeriod + iStep)
             ElseIf oElement Is .ledtPeriodTime Then
-                hPeriodTime.Time = If(hPeriodTime.Time + tsStep > cMaxPeriodTime, cMaxPeriodTime, hPeriodTime.Time + tsStep)
+                Dim tsTime As TimeSpan = hPeriodTime.Time + tsStep
+                hPeriodTime.Time = If(tsTime > cMaxPeriodTime, cMaxPeriodTime, tsTime)
             ElseIf oElement Is .ledtPenaltyTimeHome1 Then
                 ChangePenalty(.dgvPenaltyListHome, 0, tsStep)
             ElseIf oElement Is .ledtPenaltyTimeHome2 Then
