@@ -112,7 +112,7 @@ Friend Class frmController
         ' SizeChanged, which stretches relative to these recorded properties.
         m_oStretch = New Stretch(Me, Nothing)
         m_oStretch.RecordProps()
-        m_oWindowState = New MD.Common.WindowState("Hockey Scoreboard Standard", cWindowName, Me)
+        m_oWindowState = New MD.Common.WindowState(cAppName, cWindowName, Me)
         If SaveWindowState() Then
             m_oWindowState.Load()
         End If
