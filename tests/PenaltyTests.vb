@@ -40,7 +40,7 @@ Public Class PenaltyTests
                 MouseDown(oMinutes, x, If(x Mod 2 = 0, 1, oMinutes.Height - 2))
                 MouseUp(oMinutes)
                 SendKey(oMinutes, &H100, Keys.End)
-                SendKey(oMinutes, &H102, 8)
+                SendKey(oMinutes, &H102, AscW(ControlChars.Back))
                 SendKey(oMinutes, &H102, AscW("1"))
             Next
             For x As Integer = 0 To oMinutes.Width

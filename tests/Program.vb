@@ -1,7 +1,5 @@
 ' Starts the program as its start does and works its windows as a user does.
 Friend Module Program
-    Friend Const cAppName As String = "Hockey Scoreboard Standard"
-
     ''' <summary>
     ''' Shows the scoreboard's default instance, whose Load shows the controller; bFresh first
     ''' removes every stored option and window state.
